@@ -6,7 +6,7 @@ Partial Public Class frmWeb
     ''' circles, scale bars, and links as triangles or bands. Colours, hatches and counts are read
     ''' from FrmSpecies and FrmOptions on every call.
     ''' </summary>
-    Private Sub pic_1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub pic_1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pic_1.Paint
 
         Dim fnt_std As Font
         fnt_std = New Font("Arial", 11)

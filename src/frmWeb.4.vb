@@ -12,7 +12,7 @@ Partial Public Class frmWeb
     ''' <summary>
     ''' Scale colour, kept in the project file as scale_color.
     ''' </summary>
-    Public colScale As SolidBrush
+    Public colScale As New SolidBrush(Color.DarkGray)
 
     Friend WithEvents pic_1 As System.Windows.Forms.PictureBox
     Friend WithEvents DataSet1 As foodweb_intraguild.DataSet1
@@ -41,7 +41,7 @@ Partial Public Class frmWeb
         If sender IsNot men_open Then changed = True
     End Sub
 
-    Private Sub men_open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_open.Click
 
         If changed = True Then
             ' Yes saves first and continues, No continues without saving, and Cancel keeps the
@@ -146,7 +146,7 @@ Partial Public Class frmWeb
         End If
 
     End Sub
-    Private Sub men_savedata_as_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_savedata_as_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_savedata_as.Click
         ' Row 0 of general holds the display settings. It is created on the first save of a new
         ' project and overwritten afterwards.
         If FrmSpecies.ds.general.Rows.Count = 0 Then
@@ -213,7 +213,7 @@ Partial Public Class frmWeb
             changed = False
         End If
     End Sub
-    Private Sub men_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_save.Click
         ' An empty path means no file is bound yet, so Save As runs instead. The code below
         ' expects general row 0, which exists once a project was opened or saved as.
         If txt_file.Text = "" Then
@@ -248,19 +248,19 @@ Partial Public Class frmWeb
         fs.Close()
         changed = False
     End Sub
-    Private Sub men_interactions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_interactions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_interactions.Click
         ' Show then Hide again, so the Species form has loaded before its handler runs.
         FrmSpecies.Show()
         FrmSpecies.Hide()
         FrmSpecies.cmd_open_interact_Click(sender, e)
 
     End Sub
-    Private Sub men_species_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_species_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_species.Click
         If txt_file.Text = "" Then FrmSpecies.Text = "Species" Else FrmSpecies.Text = "Species - " & System.IO.Path.GetFileNameWithoutExtension(txt_file.Text)
         FrmSpecies.Show()
         FrmSpecies.Activate()
     End Sub
-    Private Sub men_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_close.Click
         If changed = True Then
             Dim result As DialogResult = MessageBox.Show("Save the current project?", "Save", MessageBoxButtons.YesNoCancel, System.Windows.Forms.MessageBoxIcon.Question)
             If result = Windows.Forms.DialogResult.Yes Then
@@ -271,7 +271,7 @@ Partial Public Class frmWeb
         End If
         Me.Close()
     End Sub
-    Private Sub men_save_web_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_save_web_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_save_web.Click
         Dim dlg As New SaveFileDialog
         With dlg
             .Filter = "bitmap (*.bmp)|*.bmp|png (*.png)|*.png"

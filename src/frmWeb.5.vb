@@ -6,7 +6,7 @@ Partial Public Class frmWeb
     Public newfile As Boolean
 
 #Region "file control "
-    Private Sub men_new_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub men_new_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_new.Click
         ' Reached from men_open, the save prompt is skipped and the reset runs without asking.
         If Not sender Is men_open Then
             If changed Then

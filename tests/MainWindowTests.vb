@@ -1,0 +1,15 @@
+Imports foodweb_intraguild
+
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub MainWindowOpensOnBlankWhiteWeb()
+        Dim web As frmWeb = Program.Web
+        web.men_new.PerformClick()
+        Dim bmp As Bitmap = CType(web.pic_1.Image, Bitmap)
+        Assert.Equal(New Size(1234, 775), bmp.Size)
+        Assert.Equal(Color.White.ToArgb, bmp.GetPixel(600, 400).ToArgb)
+        Assert.Equal("food web", web.Text)
+    End Sub
+
+End Class
