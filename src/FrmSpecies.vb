@@ -1470,7 +1470,7 @@ Public Class FrmSpecies
                 ' The interaction window shows pairs of the species being discarded, so it is
                 ' closed with them.
                 If FrmInteractions IsNot Nothing Then
-                    FrmInteractions.Close()
+                    FrmInteractions = Nothing
                 End If
                 ' The scales of all three levels go back to "0" along with the species.
                 FrmOptions.txt_scale_preytop.Text = "0"

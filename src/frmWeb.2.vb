@@ -405,7 +405,7 @@ Partial Public Class frmWeb
         Next
 
         ' This repaints the form with the values just computed, and pic_1 then shows bmp.
-        Me.Refresh()
+        pic_1.Refresh()
         pic_1.Image = bmp
     End Sub
 

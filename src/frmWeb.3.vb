@@ -1038,11 +1038,11 @@ Partial Public Class frmWeb
             Dim cml_preyTop(PreyTopAbundance.Length - 1) As Double
             Dim cml_preyTop2(PreyTopAbundance.Length - 1) As Double
 
-            Dim links_pred_preyLow_w(PredAbundance.Length - 1, PreyLowAbundance.Length - 1) As Double
-            Dim links_pred_preyTop_w(PredAbundance.Length - 1, PreyTopAbundance.Length - 1) As Double
+            Dim links_pred_preyLow_w(PredAbundance.Length - 1, PreyLowAbundance.Length - 1) As Single
+            Dim links_pred_preyTop_w(PredAbundance.Length - 1, PreyTopAbundance.Length - 1) As Single
 
-            Dim links_preyTop_pred_w(PreyTopAbundance.Length - 1, PredAbundance.Length - 1) As Double 'preytop pred
-            Dim links_preyLow_pred_w(PreyLowAbundance.Length - 1, PredAbundance.Length - 1) As Double 'preylow pred
+            Dim links_preyTop_pred_w(PreyTopAbundance.Length - 1, PredAbundance.Length - 1) As Single 'preytop pred
+            Dim links_preyLow_pred_w(PreyLowAbundance.Length - 1, PredAbundance.Length - 1) As Single 'preylow pred
 
 
             Dim summe_links_pred_preyTop_w(PredAbundance.Length - 1) As Double

@@ -24,7 +24,7 @@ Partial Public Class frmWeb
         newfile = True
 #Region "restore initial condition"
         If Not FrmInteractions Is Nothing Then
-            FrmInteractions.Close()
+            FrmInteractions = Nothing
         End If
         ' Species are deleted before the form is closed. openfile is held True only across this
         ' Close call.
@@ -58,6 +58,7 @@ Partial Public Class frmWeb
         colScale.Color = Color.DarkGray
         Me.Text = "food web"
         newfile = False
+        changed = False
 #End Region
         ' The diagram is redrawn once, after every option has been reset.
         cmd_load_Click(sender, e)

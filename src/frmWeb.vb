@@ -40,9 +40,10 @@ Partial Class frmWeb
     Public colpR(), colpBlow(), colpBtop() As Pen
     Public scaleHachures As Brush
 
-    ' Drawing state of pic_1_Paint. x stays untyped: the link lines add Double widths to it.
+    ' Drawing state of pic_1_Paint. x is Single like the link widths added to it, so the link
+    ' lines call the Single overload of DrawLine.
     Public g As Graphics
-    Public x
+    Public x As Single
     Public y As Integer
     Public pred_ziel(), preyTop_ziel(), preyLow_ziel() As Integer
 

@@ -4,8 +4,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub MainWindowOpensOnBlankWhiteWeb()
+        NewProject()
         Dim web As frmWeb = Program.Web
-        web.men_new.PerformClick()
         Dim bmp As Bitmap = CType(web.pic_1.Image, Bitmap)
         Assert.Equal(New Size(1234, 775), bmp.Size)
         Assert.Equal(Color.White.ToArgb, bmp.GetPixel(600, 400).ToArgb)
