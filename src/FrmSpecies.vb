@@ -1507,6 +1507,8 @@ Public Class FrmSpecies
                 men_editLow.Enabled = False
                 cmd_open_interact.Enabled = False
                 frmWeb.men_interactions.Enabled = False
+                ' Only New holds newfile set until its reset ends; a delete from this menu draws again.
+                If sender Is men_del Then frmWeb.newfile = False
             End If
         End If
         frmWeb.changed = True
