@@ -123,16 +123,17 @@ Public Class FrmInteractions
                 Dim drinteractions As DataSet1.pred_preytopRow = FrmSpecies.ds.pred_preytop(zeile)
                 drinteractions.InterStrength = txt_strength.Text
 
-                For i = 0 To FrmSpecies.ds.preytop.Rows.Count - 1
+                For i = 0 To FrmSpecies.ds.predator.Rows.Count - 1
                     totper = 0
-                    For R = 0 To FrmSpecies.ds.preytop_pred.Rows.Count - 1
-                        Dim drstrength As DataSet1.preytop_predRow = FrmSpecies.ds.preytop_pred(R)
-                        If drstrength.InterPred = FrmSpecies.ds.preytop(i).PreyTopNum Then
+                    For R = 0 To FrmSpecies.ds.pred_preytop.Rows.Count - 1
+                        Dim drstrength As DataSet1.pred_preytopRow = FrmSpecies.ds.pred_preytop(R)
+                        If drstrength.InterPred = FrmSpecies.ds.predator(i).PredNum Then
                             totper = totper + drstrength.InterStrength
                         End If
                     Next R
+
                     If Math.Round(totper) > 100 Then
-                        MessageBox.Show("Total interaction strength of " & FrmSpecies.tb_preyTop_lbl(i).Text & " exceeds 100%" & vbCrLf & "Web will not be drawn correctly", "warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("Total interaction strength of " & FrmSpecies.tb_pred_lbl(i).Text & " exceeds 100%" & vbCrLf & "Web will not be drawn correctly", "warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End If
                 Next i
 
@@ -149,17 +150,16 @@ Public Class FrmInteractions
                 Dim drinteractions As DataSet1.preytop_predRow = FrmSpecies.ds.preytop_pred(zeile)
                 drinteractions.InterStrength = txt_strength.Text
 
-                For i = 0 To FrmSpecies.ds.predator.Rows.Count - 1
+                For i = 0 To FrmSpecies.ds.preytop.Rows.Count - 1
                     totper = 0
-                    For R = 0 To FrmSpecies.ds.pred_preytop.Rows.Count - 1
-                        Dim drstrength As DataSet1.pred_preytopRow = FrmSpecies.ds.pred_preytop(R)
-                        If drstrength.InterPred = FrmSpecies.ds.predator(i).PredNum Then
+                    For R = 0 To FrmSpecies.ds.preytop_pred.Rows.Count - 1
+                        Dim drstrength As DataSet1.preytop_predRow = FrmSpecies.ds.preytop_pred(R)
+                        If drstrength.InterPred = FrmSpecies.ds.preytop(i).PreyTopNum Then
                             totper = totper + drstrength.InterStrength
                         End If
                     Next R
-
                     If Math.Round(totper) > 100 Then
-                        MessageBox.Show("Total interaction strength of " & FrmSpecies.tb_pred_lbl(i).Text & " exceeds 100%" & vbCrLf & "Web will not be drawn correctly", "warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("Total interaction strength of " & FrmSpecies.tb_preyTop_lbl(i).Text & " exceeds 100%" & vbCrLf & "Web will not be drawn correctly", "warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End If
                 Next i
             End If
