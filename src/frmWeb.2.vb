@@ -404,7 +404,7 @@ Partial Public Class frmWeb
             preyTop_pred_linksumme(counter) = xd
         Next
 
-        ' This repaints the form with the values just computed, and pic_1 then shows bmp.
+        ' This repaints pic_1 with the values just computed, and pic_1 then shows bmp.
         pic_1.Refresh()
         pic_1.Image = bmp
     End Sub

@@ -7,6 +7,11 @@ Partial Public Class frmWeb
     ''' from FrmSpecies and FrmOptions on every call.
     ''' </summary>
     Private Sub pic_1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pic_1.Paint
+        ' Under Mono a message box repaints pic_1 as it disables and enables this form, so a paint
+        ' would start inside the one that shows it. That repaint is skipped; g stays with the first.
+        If painting Then Exit Sub
+        painting = True
+        Try
 
         Dim fnt_std As Font
         fnt_std = New Font("Arial", 11)
@@ -1669,7 +1674,9 @@ Partial Public Class frmWeb
             b.Dispose()
 
         End If
-
+        Finally
+            painting = False
+        End Try
     End Sub
 
 End Class

@@ -73,17 +73,18 @@ Partial Public Class frmWeb
 #Region "Help menu control"
     Private Sub men_legend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_legend.Click
         FrmLegend.Show()
-        FrmLegend.Refresh()
+        FrmLegend.pb_legend.Refresh()
         ' The image is assigned after the form is shown and refreshed.
         FrmLegend.pb_legend.Image = FrmLegend.bmp_legend
     End Sub
     Private Sub men_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_help.Click
         Dim adobe_dir As String = My.Application.Info.DirectoryPath.ToString
-        ' The manual is looked up next to the executable. Starting a PDF path opens it with the
-        ' shell's default viewer.
+        ' The manual is looked up next to the executable and opened with the desktop's viewer.
         If File.Exists(adobe_dir & "\Manual-FWD.pdf") = True Then
             Dim readme As New Process
-            readme.StartInfo.FileName = adobe_dir & "\Manual-FWD.pdf"
+            ' Mono opens no document by itself, so the desktop's viewer is started through xdg-open.
+            readme.StartInfo.FileName = "xdg-open"
+            readme.StartInfo.Arguments = """" & Path.Combine(adobe_dir, "Manual-FWD.pdf") & """"
             readme.Start()
         Else
             Dim answer As Integer = MessageBox.Show("File " & adobe_dir & "\Manual-FWD.pdf does not exst." & ControlChars.CrLf & "Do you want to search manually?", "File search", MessageBoxButtons.YesNo)
@@ -105,7 +106,9 @@ Partial Public Class frmWeb
         Dim adobe_dir As String = My.Application.Info.DirectoryPath.ToString
         If File.Exists(adobe_dir & "\license.pdf") = True Then
             Dim readme As New Process
-            readme.StartInfo.FileName = adobe_dir & "\license.pdf"
+            ' Mono opens no document by itself, so the desktop's viewer is started through xdg-open.
+            readme.StartInfo.FileName = "xdg-open"
+            readme.StartInfo.Arguments = """" & Path.Combine(adobe_dir, "license.pdf") & """"
             readme.Start()
         Else
             Dim answer As Integer = MessageBox.Show("File " & adobe_dir & "\license.pdf does not exst." & ControlChars.CrLf & "Do you want to search manually?", "File search", MessageBoxButtons.YesNo)

@@ -43,6 +43,7 @@ Partial Class frmWeb
     ' Drawing state of pic_1_Paint. x is Single like the link widths added to it, so the link
     ' lines call the Single overload of DrawLine.
     Public g As Graphics
+    Private painting As Boolean
     Public x As Single
     Public y As Integer
     Public pred_ziel(), preyTop_ziel(), preyLow_ziel() As Integer
