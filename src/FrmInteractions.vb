@@ -131,7 +131,6 @@ Public Class FrmInteractions
                             totper = totper + drstrength.InterStrength
                         End If
                     Next R
-
                     If Math.Round(totper) > 100 Then
                         MessageBox.Show("Total interaction strength of " & FrmSpecies.tb_pred_lbl(i).Text & " exceeds 100%" & vbCrLf & "Web will not be drawn correctly", "warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End If
@@ -158,6 +157,7 @@ Public Class FrmInteractions
                             totper = totper + drstrength.InterStrength
                         End If
                     Next R
+
                     If Math.Round(totper) > 100 Then
                         MessageBox.Show("Total interaction strength of " & FrmSpecies.tb_preyTop_lbl(i).Text & " exceeds 100%" & vbCrLf & "Web will not be drawn correctly", "warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End If
