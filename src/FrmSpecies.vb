@@ -1502,6 +1502,11 @@ Public Class FrmSpecies
                 count_pred = 0
                 count_preyTop = 0
                 count_preyLow = 0
+                ' The interactions go with the species, so species added later start at strength 0.
+                ds.pred_preylow.Clear()
+                ds.PreyLow_Pred.Clear()
+                ds.pred_preytop.Clear()
+                ds.preytop_pred.Clear()
                 men_editMid.Enabled = False
                 men_editTop.Enabled = False
                 men_editLow.Enabled = False

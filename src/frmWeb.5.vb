@@ -79,12 +79,17 @@ Partial Public Class frmWeb
     End Sub
     Private Sub men_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_help.Click
         Dim adobe_dir As String = My.Application.Info.DirectoryPath.ToString
-        ' The manual is looked up next to the executable and opened with the desktop's viewer.
+        ' The manual is looked up next to the executable. Starting a PDF path opens it with the
+        ' shell's default viewer.
         If File.Exists(adobe_dir & "\Manual-FWD.pdf") = True Then
             Dim readme As New Process
-            ' Mono opens no document by itself, so the desktop's viewer is started through xdg-open.
-            readme.StartInfo.FileName = "xdg-open"
-            readme.StartInfo.Arguments = """" & Path.Combine(adobe_dir, "Manual-FWD.pdf") & """"
+            ' Under Unix, Mono's shell start answers "Access denied", so xdg-open is given the path.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                readme.StartInfo.FileName = "xdg-open"
+                readme.StartInfo.Arguments = """" & Path.Combine(adobe_dir, "Manual-FWD.pdf") & """"
+            Else
+                readme.StartInfo.FileName = adobe_dir & "\Manual-FWD.pdf"
+            End If
             readme.Start()
         Else
             Dim answer As Integer = MessageBox.Show("File " & adobe_dir & "\Manual-FWD.pdf does not exst." & ControlChars.CrLf & "Do you want to search manually?", "File search", MessageBoxButtons.YesNo)
@@ -106,9 +111,13 @@ Partial Public Class frmWeb
         Dim adobe_dir As String = My.Application.Info.DirectoryPath.ToString
         If File.Exists(adobe_dir & "\license.pdf") = True Then
             Dim readme As New Process
-            ' Mono opens no document by itself, so the desktop's viewer is started through xdg-open.
-            readme.StartInfo.FileName = "xdg-open"
-            readme.StartInfo.Arguments = """" & Path.Combine(adobe_dir, "license.pdf") & """"
+            ' Under Unix, Mono's shell start answers "Access denied", so xdg-open is given the path.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                readme.StartInfo.FileName = "xdg-open"
+                readme.StartInfo.Arguments = """" & Path.Combine(adobe_dir, "license.pdf") & """"
+            Else
+                readme.StartInfo.FileName = adobe_dir & "\license.pdf"
+            End If
             readme.Start()
         Else
             Dim answer As Integer = MessageBox.Show("File " & adobe_dir & "\license.pdf does not exst." & ControlChars.CrLf & "Do you want to search manually?", "File search", MessageBoxButtons.YesNo)

@@ -95,10 +95,15 @@ Public Class SpeciesTests
         Assert.Equal("0", Options.txt_scale_pred.Text)
         Assert.False(Species.cmd_open_interact.Enabled)
         Assert.False(Web.men_interactions.Enabled)
-        ' The web is drawn again from what is entered next.
+        ' The web is drawn again from what is entered next, with no strength left from before.
         AddSpecies(Species.cmd_addpred, "fox", "10", Color.Black)
+        AddSpecies(Species.cmd_addpreytop, "lynx", "10", Color.Red)
+        AddSpecies(Species.cmd_addpreylow, "hare", "10", Color.Blue)
         Species.cmd_ok2.PerformClick()
         Assert.Equal(Color.Black.ToArgb, CType(Web.pic_1.Image, Bitmap).GetPixel(400, 350).ToArgb)
+        For Each pairs As DataTable In {Species.ds.pred_preylow, Species.ds.PreyLow_Pred, Species.ds.pred_preytop, Species.ds.preytop_pred}
+            Assert.Equal(0.0F, Assert.Single(pairs.Rows)("InterStrength"))
+        Next
     End Sub
 
     <Fact>
