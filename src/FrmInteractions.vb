@@ -42,6 +42,12 @@ Public Class FrmInteractions
             index2 = lst_prey.SelectedIndex
         End If
 
+        ' A strength that is not a number is refused before any table is written.
+        If IsNumeric(txt_strength.Text) = False Then
+            MessageBox.Show("Interaction strength has to be a number", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         'write data row for interactions table - check, if important row already exists:
         If rad_lowpanel.Checked = True And FrmSpecies.count_preyLow > 0 Then 'low panel
 
@@ -57,8 +63,7 @@ Public Class FrmInteractions
 
                 'write data row for interactions table
                 Dim drinteractions As DataSet1.pred_preylowRow = FrmSpecies.ds.pred_preylow(zeile)
-                ' The text is converted to a number using the current culture. Text that is not a
-                ' number raises an exception here, and this handler does not catch it.
+                ' The text is converted to a number using the current culture.
                 drinteractions.InterStrength = txt_strength.Text
 
                 For i = 0 To FrmSpecies.ds.predator.Rows.Count - 1
@@ -313,7 +318,8 @@ Public Class FrmInteractions
                 Next
             End If
             ' cmd_input_Click first stores txt_strength into the selected link of the active
-            ' panel, then rebuilds both panel lists.
+            ' panel, then rebuilds both panel lists. On this panel that link is cleared as well.
+            If rad_lowpanel.Checked = True Then txt_strength.Text = "0"
             cmd_input_Click(sender, e)
             frmWeb.changed = True
         End If
@@ -334,6 +340,7 @@ Public Class FrmInteractions
                 Next
 
             End If
+            If rad_toppanel.Checked = True Then txt_strength.Text = "0"
             cmd_input_Click(sender, e)
             frmWeb.changed = True
         End If
@@ -354,6 +361,8 @@ Public Class FrmInteractions
         Dim delimiters() As Char = {";"c}
         Dim aktentry As String
         Dim trennung() As String
+        ' Declared here so that an import error still closes the file.
+        Dim fStream As FileStream = Nothing
 
         'open dialog
         Dim dailog As New OpenFileDialog
@@ -364,7 +373,7 @@ Public Class FrmInteractions
                 Try
                     ' FileShare.None refuses a file that another program holds open, which ends in
                     ' the error message below.
-                    Dim fStream As New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
+                    fStream = New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
                     Dim sr As New StreamReader(fStream)
                     Dim row As DataSet1.pred_preytopRow
                     Dim updaterow As Integer
@@ -406,12 +415,13 @@ Public Class FrmInteractions
                     sr.Close()
                     fStream.Close()
                 Catch ex As Exception
+                    If fStream IsNot Nothing Then fStream.Close()
                     MessageBox.Show("Error importing data!" & vbCrLf & "Please check data format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
 
             Else 'top-down
                 Try
-                    Dim fStream As New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
+                    fStream = New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
                     Dim sr As New StreamReader(fStream)
                     Dim row As DataSet1.preytop_predRow
                     Dim updaterow As Integer
@@ -453,6 +463,7 @@ Public Class FrmInteractions
                     sr.Close()
                     fStream.Close()
                 Catch ex As Exception
+                    If fStream IsNot Nothing Then fStream.Close()
                     MessageBox.Show("Error importing data!" & vbCrLf & "Please check data format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
@@ -466,6 +477,8 @@ Public Class FrmInteractions
         Dim delimiters() As Char = {";"c}
         Dim aktentry As String
         Dim trennung() As String
+        ' Declared here so that an import error still closes the file.
+        Dim fStream As FileStream = Nothing
 
         'open dialog
         Dim dailog As New OpenFileDialog
@@ -474,7 +487,7 @@ Public Class FrmInteractions
         If dailog.ShowDialog = DialogResult.OK Then
             If rad_CascadeBottom.Checked = True Then
                 Try
-                    Dim fStream As New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
+                    fStream = New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
                     Dim sr As New StreamReader(fStream)
                     Dim row As DataSet1.pred_preylowRow
                     Dim updaterow As Integer
@@ -510,11 +523,12 @@ Public Class FrmInteractions
                     sr.Close()
                     fStream.Close()
                 Catch ex As Exception
+                    If fStream IsNot Nothing Then fStream.Close()
                     MessageBox.Show("Error importing data!" & vbCrLf & "Please check data format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Else
                 Try
-                    Dim fStream As New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
+                    fStream = New FileStream(dailog.FileName, FileMode.Open, FileAccess.Read, FileShare.None)
                     Dim sr As New StreamReader(fStream)
                     Dim row As DataSet1.PreyLow_PredRow
                     Dim updaterow As Integer
@@ -554,6 +568,7 @@ Public Class FrmInteractions
                     sr.Close()
                     fStream.Close()
                 Catch ex As Exception
+                    If fStream IsNot Nothing Then fStream.Close()
                     MessageBox.Show("Error importing data!" & vbCrLf & "Please check data format", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If

@@ -89,8 +89,8 @@ Public Class FrmOptions
             Else
                 txt_scale_preylow.TabStop = False
             End If
-            txt_scale_pred.Enabled = True
-            txt_scale_pred.TabStop = True
+            txt_scale_pred.Enabled = Not chk_NopreyMid.Checked
+            txt_scale_pred.TabStop = Not chk_NopreyMid.Checked
         Else
             ' With all levels on the same scale, only one scale box stays editable: the box for
             ' the level whose sum text equals frmWeb.sum_gr. A level whose abundance is hidden is
@@ -110,7 +110,7 @@ Public Class FrmOptions
                 txt_scale_pred.Enabled = False
                 txt_scale_pred.TabStop = False
             ElseIf txt_preytop_sum.Text = frmWeb.sum_gr And chk_nopreytop.Checked = True Then
-                If txt_pred_sum.Text >= txt_preylow_sum.Text Then
+                If CDbl(txt_pred_sum.Text) >= CDbl(txt_preylow_sum.Text) Then
                     txt_scale_preytop.Enabled = False
                     txt_scale_preytop.TabStop = False
                     txt_scale_preylow.Enabled = False
@@ -135,7 +135,7 @@ Public Class FrmOptions
                 txt_scale_pred.TabStop = False
 
             ElseIf txt_preylow_sum.Text = frmWeb.sum_gr And chk_nopreylow.Checked = True Then
-                If txt_pred_sum.Text >= txt_preytop_sum.Text Then
+                If CDbl(txt_pred_sum.Text) >= CDbl(txt_preytop_sum.Text) Then
                     txt_scale_preytop.Enabled = False
                     txt_scale_preytop.TabStop = False
                     txt_scale_preylow.Enabled = False
@@ -143,12 +143,12 @@ Public Class FrmOptions
                     txt_scale_pred.Enabled = True
                     txt_scale_pred.TabStop = True
                 Else
-                    txt_scale_preytop.Enabled = False
-                    txt_scale_preytop.TabStop = False
+                    txt_scale_preytop.Enabled = True
+                    txt_scale_preytop.TabStop = True
                     txt_scale_preylow.Enabled = False
                     txt_scale_preylow.TabStop = False
-                    txt_scale_pred.Enabled = True
-                    txt_scale_pred.TabStop = True
+                    txt_scale_pred.Enabled = False
+                    txt_scale_pred.TabStop = False
                 End If
             Else
                 txt_scale_preytop.Enabled = False
@@ -429,9 +429,11 @@ Public Class FrmOptions
         Me.Hide()
     End Sub
 
-    Private Sub FrmOptions_FormClosing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' Closing is cancelled so the form is only hidden and keeps its instance. Closing it from
-        ' the title bar therefore acts like cancel and reverts any unapplied edits.
+    Private Sub FrmOptions_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing by the user is cancelled so the form is only hidden and keeps its instance.
+        ' Closing it from the title bar therefore acts like cancel and reverts any unapplied edits.
+        ' When the program or the system closes every window, this one closes too.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         cmd_exit_click(sender, e)
     End Sub

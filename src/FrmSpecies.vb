@@ -106,6 +106,11 @@ Public Class FrmSpecies
     ''' </summary>
     Public openinteraction As Boolean
     ''' <summary>
+    ''' Set by men_copypredtoprey_Click. OK then clears the stored top level and its pair tables;
+    ''' cancel keeps them.
+    ''' </summary>
+    Public copiedpredtoprey As Boolean
+    ''' <summary>
     ''' Holds the species tables predator (mid level), preytop and preylow, plus the four
     ''' interaction tables between the mid level and each prey level.
     ''' </summary>
@@ -407,9 +412,25 @@ Public Class FrmSpecies
     ''' them, then hands over to the main form.
     ''' </summary>
     Public Sub cmd_ok2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_ok2.Click
+        ' An abundance that is not a number is refused before anything is hidden or written, and
+        ' the window stays open to correct it.
+        For Each abund In tb_pred_abund.Take(count_pred).Concat(tb_preyLow_abund.Take(count_preyLow)).Concat(tb_preyTop_abund.Take(count_preyTop))
+            If IsNumeric(abund.Text) = False Then
+                Me.Show()
+                MessageBox.Show("Abundance """ & abund.Text & """ is not a number", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+        Next
         ' Hiding comes first. The instance and its generated controls stay alive for the next
         ' opening.
         Me.Hide()
+        ' A copy of the mid level replaces the stored top level and all strengths involving it.
+        If copiedpredtoprey = True Then
+            ds.preytop.Clear()
+            ds.pred_preytop.Clear()
+            ds.preytop_pred.Clear()
+            copiedpredtoprey = False
+        End If
 
         ' Fewer entries than rows means something was deleted. The table is cleared, and the
         ' append loop below then starts at row 0 and writes every entry again. Example: 3 entries
@@ -431,9 +452,8 @@ Public Class FrmSpecies
             For i = ds.predator.Rows.Count To tb_pred_lbl.Length - 1
                 Dim predatorRow As DataSet1.predatorRow = ds.predator.NewpredatorRow()
                 predatorRow.PredName = tb_pred_lbl(i).Text
-                ' The abundance text must convert to Single. CSng follows the current culture, so
-                ' "1.5" and "1,5" read differently by locale. Text that does not convert throws,
-                ' and the rest of the save does not run after the form has already been hidden.
+                ' The abundance text was checked above. CSng follows the current culture, so
+                ' "1.5" and "1,5" read differently by locale.
                 predatorRow.PredAbundance = CSng(tb_pred_abund(i).Text)
                 predatorRow.PredColor = pred_col(i).ToArgb
                 predatorRow.PredHach = PredHach_index(i)
@@ -723,6 +743,8 @@ Public Class FrmSpecies
 
         ' Called only after all tables are consistent, so the main form loads complete data.
         frmWeb.cmd_load_Click(sender, e)
+        ' The project now holds what was confirmed, so leaving it asks to save first.
+        frmWeb.changed = True
     End Sub
 
     ''' <summary>
@@ -775,6 +797,7 @@ Public Class FrmSpecies
         count_pred = 0
         count_preyLow = 0
         count_preyTop = 0
+        copiedpredtoprey = False
 
         FrmSpecies_Load(sender, e)
     End Sub
@@ -786,6 +809,11 @@ Public Class FrmSpecies
     Public Sub cmd_open_interact_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_open_interact.Click
         openinteraction = True
         cmd_ok2_Click(sender, e)
+        ' Still shown means OK refused an abundance, so the interactions window does not open.
+        If Me.Visible Then
+            openinteraction = False
+            Exit Sub
+        End If
         ' With no top species only the bottom panel is offered, and with no bottom species only
         ' the top. With both, both are enabled and top is preselected. Top is tested first, so if
         ' both prey levels are empty the bottom panel is chosen.
@@ -1313,15 +1341,14 @@ Public Class FrmSpecies
                 pnl_top.Controls.Remove(tb_preyTop_abund(i))
                 pnl_top.Controls.Remove(tb_preyTop_lbl(i))
                 pnl_top.Controls.Remove(pb_PreyTopHach(i))
+                tb_preyTop_abund(i).Dispose() : tb_preyTop_lbl(i).Dispose() : pb_PreyTopHach(i).Dispose()
             Next
         End If
         ' The count restarts so the copies fill slots from 0 and rows from y = 15.
         count_preyTop = 0
-        ' With preytop empty, OK finds count_preyTop above the row count and appends every copied
+        ' OK clears preytop, finds count_preyTop above the row count and appends every copied
         ' entry as a new row. The pair tables are then rebuilt with strength 0.
-        ds.preytop.Clear()
-        ds.pred_preytop.Clear()
-        ds.preytop_pred.Clear()
+        copiedpredtoprey = True
         If count_pred > 0 Then
             ' The bound is the mid arrays' length. The guard on count_pred is needed because those
             ' arrays keep one slot when empty.
@@ -1340,6 +1367,7 @@ Public Class FrmSpecies
                     .ReadOnly = True
                 End With
                 pnl_top.Controls.Add(tb_preyTop_lbl(i))
+                AddHandler tb_preyTop_lbl(i).DoubleClick, AddressOf men_editTop_Click
 
 
                 ReDim Preserve tb_preyTop_abund(i)
@@ -1436,13 +1464,14 @@ Public Class FrmSpecies
     End Sub
 
     ''' <summary>
-    ''' Closing the window acts as cancel unless the main form is opening a file.
+    ''' Closing the window acts as cancel unless the main form is opening a file or every window
+    ''' is being closed.
     ''' </summary>
-    Private Sub FrmSpecies_FormClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' While frmWeb.openfile is True the close proceeds. Otherwise it is cancelled and handled
-        ' like cancel, which hides the form and reloads it from ds, so the instance and its fields
-        ' survive for the next opening.
-        If frmWeb.openfile = True Then
+    Private Sub FrmSpecies_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' While frmWeb.openfile is True, or when the program or the system closes every window,
+        ' the close proceeds. Otherwise it is cancelled and handled like cancel, which hides the
+        ' form and reloads it from ds, so the instance and its fields survive for the next opening.
+        If frmWeb.openfile = True Or e.CloseReason <> CloseReason.UserClosing Then
             e.Cancel = False
         Else
             e.Cancel = True
@@ -1482,6 +1511,7 @@ Public Class FrmSpecies
                         pnl_mid.Controls.Remove(tb_pred_abund(i))
                         pnl_mid.Controls.Remove(tb_pred_lbl(i))
                         pnl_mid.Controls.Remove(pb_PredHach(i))
+                        tb_pred_abund(i).Dispose() : tb_pred_lbl(i).Dispose() : pb_PredHach(i).Dispose()
                     Next
                 End If
                 If count_preyTop > 0 Then
@@ -1489,6 +1519,7 @@ Public Class FrmSpecies
                         pnl_top.Controls.Remove(tb_preyTop_abund(i))
                         pnl_top.Controls.Remove(tb_preyTop_lbl(i))
                         pnl_top.Controls.Remove(pb_PreyTopHach(i))
+                        tb_preyTop_abund(i).Dispose() : tb_preyTop_lbl(i).Dispose() : pb_PreyTopHach(i).Dispose()
                     Next
                 End If
                 If count_preyLow > 0 Then
@@ -1496,6 +1527,7 @@ Public Class FrmSpecies
                         pnl_low.Controls.Remove(tb_preyLow_abund(i))
                         pnl_low.Controls.Remove(tb_preyLow_lbl(i))
                         pnl_low.Controls.Remove(pb_PreyLowHach(i))
+                        tb_preyLow_abund(i).Dispose() : tb_preyLow_lbl(i).Dispose() : pb_PreyLowHach(i).Dispose()
                     Next
                 End If
                 ' Zero counts make the next add start at slot 0 and row y = 15.
@@ -1547,6 +1579,7 @@ Public Class FrmSpecies
                         pnl_mid.Controls.Remove(tb_pred_abund(c))
                         pnl_mid.Controls.Remove(tb_pred_lbl(c))
                         pnl_mid.Controls.Remove(pb_PredHach(c))
+                        tb_pred_abund(c).Dispose() : tb_pred_lbl(c).Dispose() : pb_PredHach(c).Dispose()
                     Next
                 End If
                 count_pred = 0
@@ -1681,6 +1714,7 @@ Public Class FrmSpecies
                         pnl_top.Controls.Remove(tb_preyTop_abund(c))
                         pnl_top.Controls.Remove(tb_preyTop_lbl(c))
                         pnl_top.Controls.Remove(pb_PreyTopHach(c))
+                        tb_preyTop_abund(c).Dispose() : tb_preyTop_lbl(c).Dispose() : pb_PreyTopHach(c).Dispose()
                     Next
                 End If
                 count_preyTop = 0
@@ -1788,6 +1822,7 @@ Public Class FrmSpecies
                         pnl_low.Controls.Remove(tb_preyLow_abund(c))
                         pnl_low.Controls.Remove(tb_preyLow_lbl(c))
                         pnl_low.Controls.Remove(pb_PreyLowHach(c))
+                        tb_preyLow_abund(c).Dispose() : tb_preyLow_lbl(c).Dispose() : pb_PreyLowHach(c).Dispose()
                     Next
                 End If
                 count_preyLow = 0
@@ -1999,6 +2034,7 @@ Public Class FrmSpecies
             ' The dataset row stays for now. At OK the count is below the row count, which clears
             ' the table and rebuilds it from the arrays.
             count_preyTop = count_preyTop - 1
+            If count_preyTop = 0 Then men_editTop.Enabled = False
         End If
     End Sub
 
@@ -2019,6 +2055,7 @@ Public Class FrmSpecies
             ReDim Preserve pb_PredHach(i - 1)
             ReDim Preserve PredHach_index(i - 1)
             count_pred = count_pred - 1
+            If count_pred = 0 Then men_editMid.Enabled = False
         End If
     End Sub
 
@@ -2040,6 +2077,7 @@ Public Class FrmSpecies
             ReDim Preserve pb_PreyLowHach(i - 1)
             ReDim Preserve PreyLowHach_index(i - 1)
             count_preyLow = count_preyLow - 1
+            If count_preyLow = 0 Then men_editLow.Enabled = False
         End If
     End Sub
 End Class

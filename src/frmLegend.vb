@@ -54,6 +54,8 @@ Public Class FrmLegend
         ' pitch. For example, 3 + 20 + 10 + 10 = 43 rows gives 903 px; at 37 rows or fewer the
         ' fixed 787 px height below is used.
         Dim h As Integer = i * 21
+        ' The bitmap of the previous paint is freed, unless the picture box still shows it.
+        If bmp_legend IsNot Nothing AndAlso bmp_legend IsNot pb_legend.Image Then bmp_legend.Dispose()
         If i > 37 Then
             bmp_legend = New Bitmap(350, h)
             ' Drawing goes into bmp_legend, not e.Graphics, so the picture box shows it only
@@ -199,6 +201,8 @@ Public Class FrmLegend
             End If
 
         End If
+        ' The Graphics, fonts and brush are made fresh on each paint and released here.
+        g.Dispose() : spez.Dispose() : spez2.Dispose() : Ueber.Dispose() : Brush.Dispose()
     End Sub
 End Class '''Klasse
 '''!!!!NamsenSpace

@@ -330,9 +330,11 @@ Partial Public Class frmWeb
                 For i = 0 To PreyTopAbundance.Length - 1
                     rel_preyTop(i) = 0
                 Next
+                scl_preyTop = 0
                 For i = 0 To PreyLowAbundance.Length - 1
                     rel_preyLow(i) = 0
                 Next
+                scl_preyLow = 0
             Else
                 For i = 0 To PredAbundance.Length - 1
                     rel_pred(i) = (100 / sum_gr) * PredAbundance(i)

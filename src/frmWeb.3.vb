@@ -353,7 +353,9 @@ Partial Public Class frmWeb
 
 
         ' The bitmap is 1234 wide in both modes. Only the height changes: 1075 enlarged and 775
-        ' otherwise. pic_1 is set to the same size further down.
+        ' otherwise. pic_1 is set to the same size further down. The bitmap of the previous paint
+        ' is freed, unless pic_1 still shows it.
+        If bmp IsNot Nothing AndAlso bmp IsNot pic_1.Image Then bmp.Dispose()
         If chk_enlarge.Checked = True Then
 
             bmp = New Bitmap(1234, 1075)
@@ -643,7 +645,7 @@ Partial Public Class frmWeb
                 x = 10 + 450 / number_pred_links - 13
                 For idz = 0 To PredAbundance.Length - 1
 
-                    If PredAbundance(idz) > 0 Or linksumme_PreyUp(idz) > 0 Or linksumme_preyLow(idz) > 0 Then
+                    If PredAbundance(idz) > 0 Or linksumme_topdown(idz) > 0 Or linksumme_PreyUp(idz) > 0 Then
                         g.FillEllipse(colR(idz), x, bar_pred, 26, 26)
                         g.DrawEllipse(Pens.Black, x, bar_pred, 26, 26)
                         ' The circle centre is stored as the end point of the links drawn to this
@@ -682,10 +684,9 @@ Partial Public Class frmWeb
             End If
             'ypytop
             If FrmOptions.rad_3lev.Checked Then
-                ' The top level is drawn as circles only when chk_nopreytop is checked and either
-                ' bar mode is on or the top cascade is not selected. Every other combination draws
-                ' bars.
-                If FrmOptions.rad_bar.Checked Or FrmOptions.rad_CascadeTop.Checked = False Then
+                ' The top level is drawn as circles only when bar mode is off, chk_nopreytop is
+                ' checked and the top cascade is not selected. Every other combination draws bars.
+                If FrmOptions.rad_bar.Checked = False And FrmOptions.rad_CascadeTop.Checked = False Then
                     If FrmOptions.chk_nopreytop.Checked = False Then
 
                         If preysTop > 0 Then
@@ -1665,15 +1666,15 @@ Partial Public Class frmWeb
                 End If
 
             End If
-            ' g is released here, while bmp is kept for display. The fonts and the black brush are
-            ' made fresh on each paint and released here too.
-            g.Dispose()
-            fnt_std.Dispose()
-            fnt_sml.Dispose()
-            fnt_hd.Dispose()
-            b.Dispose()
 
         End If
+        ' g is released here, on both paths, while bmp is kept for display. The fonts and the
+        ' black brush are made fresh on each paint and released here too.
+        g.Dispose()
+        fnt_std.Dispose()
+        fnt_sml.Dispose()
+        fnt_hd.Dispose()
+        b.Dispose()
         Finally
             painting = False
         End Try

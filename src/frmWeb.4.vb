@@ -61,6 +61,7 @@ Partial Public Class frmWeb
         End With
 
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim fs As FileStream = Nothing
             Try
                 openfile = True
                 ' These are replaced from the file's general row below once the read succeeds.
@@ -69,7 +70,7 @@ Partial Public Class frmWeb
                 FrmOptions.txt_scale_preylow.Text = "0"
 
                 FrmSpecies.Close()
-                Dim fs As New FileStream(dlg.FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                fs = New FileStream(dlg.FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 FrmSpecies.ds.ReadXml(fs)
 
                 ' The first Show raises the form's Load event, and hiding it at once keeps it off
@@ -139,6 +140,7 @@ Partial Public Class frmWeb
                 fs.Close()
 
             Catch ex As Exception
+                If fs IsNot Nothing Then fs.Close()
                 men_new_Click(sender, e)
                 MessageBox.Show("file could not be opend! ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub

@@ -99,7 +99,10 @@ Partial Public Class frmWeb
                     .Filter = "pdf (*.pdf)|*.pdf|all files (*.*)|*.*"
                     .FilterIndex = 1
                     .InitialDirectory = adobe_dir
-                    .ShowDialog()
+                    ' The chosen file is opened as above.
+                    If .ShowDialog() = DialogResult.OK Then
+                        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & .FileName & """") Else Process.Start(.FileName)
+                    End If
                 End With
             End If
         End If
@@ -127,7 +130,10 @@ Partial Public Class frmWeb
                     .Filter = "pdf (*.pdf)|*.pdf|all files (*.*)|*.*"
                     .FilterIndex = 1
                     .InitialDirectory = adobe_dir
-                    .ShowDialog()
+                    ' The chosen file is opened as above.
+                    If .ShowDialog() = DialogResult.OK Then
+                        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & .FileName & """") Else Process.Start(.FileName)
+                    End If
                 End With
             End If
         End If
@@ -150,6 +156,7 @@ Partial Public Class frmWeb
             .Title = "select a folder"
         End With
         If SFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim foto_lev As StreamWriter = Nothing, foto_link As StreamWriter = Nothing
             Try
                 Dim SaveFile As String = Path.GetDirectoryName(SFD.FileName)
                 ' One prompt covers all three files. OK overwrites each one, because
@@ -169,26 +176,26 @@ Partial Public Class frmWeb
                 foto_title.Close()
 
                 Dim fs_lev As New FileStream(SaveFile & "\nodes.csv", FileMode.Create, FileAccess.Write, FileShare.ReadWrite)
-                Dim foto_lev As StreamWriter = New StreamWriter(fs_lev)
+                foto_lev = New StreamWriter(fs_lev)
                 foto_lev.WriteLine("node,level,N,color_R,color_G,color_B")
                 ' Node ids get a level suffix (_1 bottom, _2 mid, _3 top), so a label used on two
                 ' levels stays distinct. For example, "Algae" at the bottom becomes "Algae_1". The
-                ' label, abundance and colour arrays are read by the same index, so they must have
-                ' equal lengths.
-                For i As Integer = 0 To FrmSpecies.tb_preyLow_lbl.Length - 1
+                ' label, abundance and colour arrays are read by the same index up to the level's
+                ' count, so a level with no species writes no line.
+                For i As Integer = 0 To FrmSpecies.count_preyLow - 1
                     foto_lev.WriteLine(FrmSpecies.tb_preyLow_lbl(i).Text & "_1,bottom," & FrmSpecies.tb_preyLow_abund(i).Text & "," & CInt(FrmSpecies.preyLow_col(i).R) & "," & CInt(FrmSpecies.preyLow_col(i).G) & "," & CInt(FrmSpecies.preyLow_col(i).B))
                 Next
-                For i As Integer = 0 To FrmSpecies.tb_pred_lbl.Length - 1
+                For i As Integer = 0 To FrmSpecies.count_pred - 1
                     foto_lev.WriteLine(FrmSpecies.tb_pred_lbl(i).Text & "_2,mid," & FrmSpecies.tb_pred_abund(i).Text & "," & CInt(FrmSpecies.pred_col(i).R) & "," & CInt(FrmSpecies.pred_col(i).G) & "," & CInt(FrmSpecies.pred_col(i).B))
                 Next
-                For i As Integer = 0 To FrmSpecies.tb_preyTop_lbl.Length - 1
+                For i As Integer = 0 To FrmSpecies.count_preyTop - 1
                     foto_lev.WriteLine(FrmSpecies.tb_preyTop_lbl(i).Text & "_3,top," & FrmSpecies.tb_preyTop_abund(i).Text & "," & CInt(FrmSpecies.preyTop_col(i).R) & "," & CInt(FrmSpecies.preyTop_col(i).G) & "," & CInt(FrmSpecies.preyTop_col(i).B))
                 Next
                 foto_lev.Close()
 
                 tmp = SaveFile & "\" & "trophic.links.csv"
                 Dim fs_link As New FileStream(tmp, FileMode.Create, FileAccess.Write, FileShare.ReadWrite)
-                Dim foto_link As New StreamWriter(fs_link)
+                foto_link = New StreamWriter(fs_link)
                 foto_link.WriteLine("consumer,resource,strength")
                 ' Links reuse the node suffixes. In this table the consumer is top level (_3) and
                 ' the resource is mid level (_2). Rows with strength zero or below are not
@@ -216,6 +223,8 @@ Partial Public Class frmWeb
                 Next
                 foto_link.Close()
             Catch ex As Exception
+                If foto_lev IsNot Nothing Then foto_lev.Close()
+                If foto_link IsNot Nothing Then foto_link.Close()
                 MessageBox.Show("Files were not exported correctly! ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try

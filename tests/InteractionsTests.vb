@@ -66,6 +66,12 @@ Public Class InteractionsTests
         SetStrength(False, 1, 1, "30")
         Assert.Contains(Seen, Function(s) s.Contains("Total interaction strength of vole exceeds 100%"))
         Assert.Contains("vole --> owl: 30", Interactions.txt_top_panel.Text)
+        ' A strength that is not a number is refused, and the link keeps its value.
+        Seen.Clear()
+        Answer("OK")
+        SetStrength(False, 1, 1, "lots")
+        Assert.Contains(Seen, Function(s) s.Contains("has to be a number"))
+        Assert.Equal(30.0F, Species.ds.pred_preytop.First(Function(r) r.InterPred = 1 And r.InterPrey = 1).InterStrength)
         Interactions.cmd_ok.PerformClick()
     End Sub
 
@@ -76,12 +82,15 @@ Public Class InteractionsTests
         Answer("Cancel")
         Interactions.cmd_clear.PerformClick()
         Assert.Equal(60.0F, Species.ds.pred_preylow(0).InterStrength)
+        ' The selected link of the cleared panel is cleared too (hawk --> vole: 70, vole --> seeds: 40).
+        Interactions.lst_prey.SelectedIndex = 1
         Answer("OK")
         Interactions.men_clear_top.PerformClick()
         Assert.Equal(0.0F, Species.ds.preytop_pred.Max(Function(r) r.InterStrength))
         Assert.Equal(60.0F, Species.ds.pred_preylow(0).InterStrength)
         Interactions.rad_lowpanel.Checked = True
         Interactions.lst_predator.SelectedIndex = 1
+        Interactions.lst_prey.SelectedIndex = 1
         Answer("OK")
         Interactions.men_clear_low.PerformClick()
         Assert.Equal(0.0F, Species.ds.pred_preylow.Max(Function(r) r.InterStrength))

@@ -59,6 +59,33 @@ Public Class OptionsDrawingTests
         Options.chk_nopreylow.Checked = True
         Assert.False(Options.chk_scale.Enabled)
         Options.cmd_exit.PerformClick()
+        ' On one scale, only the box of the largest level shown stays editable, by number: here the
+        ' hidden top level (10) ties with the bottom (10), which beats the mid level (9).
+        ScaleSums("10", "9", "10")
+        Options.rad_UpwardsTop.Checked = True
+        Options.chk_nopreytop.Checked = True
+        Options.cmd_apply.PerformClick()
+        Options.chk_scale.Checked = True
+        Assert.True(Options.txt_scale_preylow.Enabled)
+        Assert.False(Options.txt_scale_pred.Enabled)
+        Options.cmd_exit.PerformClick()
+        ' The largest, bottom level (10) is hidden, so the top (9) goes before the mid level (5).
+        ScaleSums("9", "5", "10")
+        Options.chk_scale.Checked = True
+        Options.chk_nopreylow.Checked = True
+        Assert.True(Options.txt_scale_preytop.Enabled)
+        Assert.False(Options.txt_scale_pred.Enabled)
+        Options.cmd_exit.PerformClick()
+    End Sub
+
+    Private Shared Sub ScaleSums(ByVal top As String, ByVal mid As String, ByVal bottom As String)
+        NewProject()
+        Web.men_species.PerformClick()
+        AddSpecies(Species.cmd_addpreytop, "hawk", top, Color.Red)
+        AddSpecies(Species.cmd_addpred, "mouse", mid, Color.Green)
+        AddSpecies(Species.cmd_addpreylow, "grass", bottom, Color.Blue)
+        Species.cmd_ok2.PerformClick()
+        Web.men_options.PerformClick()
     End Sub
 
     <Fact>
@@ -81,6 +108,14 @@ Public Class OptionsDrawingTests
         Options.cmd_apply.PerformClick()
         Assert.Contains(Seen, Function(s) s.Contains("Scale is too high to be drawn"))
         Assert.Equal("10", Options.txt_scale_pred.Text)
+        ' With mid abundance hidden, a third mid species over two bottom ones gets its circle too.
+        Web.men_species.PerformClick()
+        AddSpecies(Species.cmd_addpred, "shrew", "10", Color.Purple)
+        Species.cmd_ok2.PerformClick()
+        Options.rad_UpwardsBottom.Checked = True
+        Options.chk_NopreyMid.Checked = True
+        Options.cmd_apply.PerformClick()
+        Assert.Equal(Color.Purple.ToArgb, Pixel(760, 338))
         Options.cmd_ok.PerformClick()
     End Sub
 
@@ -116,6 +151,12 @@ Public Class OptionsDrawingTests
         Dim legend As FrmLegend = foodweb_intraguild.My.Forms.FrmLegend
         Dim shown As Bitmap = CType(legend.pb_legend.Image, Bitmap)
         ' The hawk swatch of the first entry.
+        Assert.Equal(Color.Red.ToArgb, shown.GetPixel(45, 47).ToArgb)
+        ' A repaint frees the bitmap drawn before it, but not the one shown.
+        legend.pb_legend.Refresh()
+        Dim drawn As Bitmap = legend.bmp_legend
+        legend.pb_legend.Refresh()
+        Assert.Throws(Of ArgumentException)(Function() drawn.Width)
         Assert.Equal(Color.Red.ToArgb, shown.GetPixel(45, 47).ToArgb)
         Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(dir)

@@ -89,6 +89,12 @@ Public Class ProjectFileTests
         Assert.Equal(Color.DarkGray.ToArgb, Web.colScale.Color.ToArgb)
         Dim bmp As Bitmap = CType(Web.pic_1.Image, Bitmap)
         Assert.Equal(Color.White.ToArgb, bmp.GetPixel(200, 360).ToArgb)
+        ' Species confirmed with OK are a change as well.
+        Assert.False(Web.changed)
+        Web.men_species.PerformClick()
+        AddSpecies(Species.cmd_addpred, "fox", "10", Color.Brown)
+        Species.cmd_ok2.PerformClick()
+        Assert.True(Web.changed)
     End Sub
 
     <Fact>
@@ -128,6 +134,15 @@ Public Class ProjectFileTests
         Answer(Path.Combine(dir, "again"), "Cancel")
         Web.men_ExportData.PerformClick()
         Assert.Contains(Seen, Function(s) s.Contains("Replace existing files?"))
+        ' A web with no top species exports the levels it has.
+        NewProject()
+        Web.men_species.PerformClick()
+        AddSpecies(Species.cmd_addpred, "mouse", "40", Color.Green)
+        Species.cmd_ok2.PerformClick()
+        Answer(Path.Combine(dir, "again"), "OK")
+        Web.men_ExportData.PerformClick()
+        Assert.Equal({"node,level,N,color_R,color_G,color_B", "mouse_2,mid,40,0,128,0"}, File.ReadAllLines(Path.Combine(dir, "nodes.csv")))
+        Assert.Equal({"consumer,resource,strength"}, File.ReadAllLines(Path.Combine(dir, "trophic.links.csv")))
     End Sub
 
 End Class

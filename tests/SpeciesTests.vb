@@ -19,6 +19,18 @@ Public Class SpeciesTests
         Assert.Equal("", Species.txt_name.Text)
         Assert.Equal("0", Species.txt_abundance.Text)
         Assert.Equal(Color.White.ToArgb, Species.txt_name.BackColor.ToArgb)
+        ' An abundance that is not a number is refused, and the window stays open to correct it.
+        Web.men_species.PerformClick()
+        AddSpecies(Species.cmd_addpred, "rat", "many", Color.Black)
+        Seen.Clear()
+        Answer("OK", "OK")
+        Species.cmd_ok2.PerformClick()
+        Species.cmd_open_interact.PerformClick()
+        Assert.Equal(2, Seen.Where(Function(s) s.Contains("""many"" is not a number")).Count)
+        Assert.True(Species.Visible)
+        Assert.False(Interactions.Visible)
+        Assert.Equal(2, Species.ds.predator.Rows.Count)
+        Species.cmd_esc.PerformClick()
     End Sub
 
     <Fact>
@@ -98,6 +110,10 @@ Public Class SpeciesTests
         ' The web is drawn again from what is entered next, with no strength left from before.
         AddSpecies(Species.cmd_addpred, "fox", "10", Color.Black)
         AddSpecies(Species.cmd_addpreytop, "lynx", "10", Color.Red)
+        ' Deleting the only entry of a level leaves nothing there to edit.
+        Species.men_delTop.PerformClick()
+        Assert.False(Species.men_editTop.Enabled)
+        AddSpecies(Species.cmd_addpreytop, "lynx", "10", Color.Red)
         AddSpecies(Species.cmd_addpreylow, "hare", "10", Color.Blue)
         Species.cmd_ok2.PerformClick()
         Assert.Equal(Color.Black.ToArgb, CType(Web.pic_1.Image, Bitmap).GetPixel(400, 350).ToArgb)
@@ -155,6 +171,12 @@ Public Class SpeciesTests
         Species.Close()
         Assert.Equal(2, Species.count_preyLow)
         Assert.Equal(2, Species.ds.preylow.Rows.Count)
+        ' A copy of the mid level is undone too, with the top species and their links.
+        Web.men_species.PerformClick()
+        Species.men_copypredtoprey.PerformClick()
+        Species.cmd_esc.PerformClick()
+        Assert.Equal({"hawk", "owl"}, Species.tb_preyTop_lbl.Select(Function(t) t.Text))
+        Assert.Equal(70.0F, Species.ds.preytop_pred.Max(Function(r) r.InterStrength))
     End Sub
 
     <Fact>
