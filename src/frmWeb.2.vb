@@ -105,11 +105,11 @@ Partial Public Class frmWeb
         For predCount = 0 To PredAbundance.Length - 1 ' Pred-PreyTop Links
             For preyCount = 0 To PreyTopAbundance.Length - 1
                 For searchCount = 0 To FrmSpecies.ds.pred_preytop.Rows.Count - 1
-                    Dim PohedraPreytop As DataSet1.pred_preytopRow
-                    PohedraPreytop = FrmSpecies.ds.pred_preytop(searchCount)
+                    Dim Pred_Preytop As DataSet1.pred_preytopRow
+                    Pred_Preytop = FrmSpecies.ds.pred_preytop(searchCount)
                     ' Every row is scanned for every pair. If several rows name the same pair, the
                     ' last one wins.
-                    If PohedraPreytop.InterPred = predCount And PohedraPreytop.InterPrey = preyCount Then links_pred_preyTop(predCount, preyCount) = FrmSpecies.ds.pred_preytop(searchCount).InterStrength
+                    If Pred_Preytop.InterPred = predCount And Pred_Preytop.InterPrey = preyCount Then links_pred_preyTop(predCount, preyCount) = FrmSpecies.ds.pred_preytop(searchCount).InterStrength
                 Next
             Next
         Next
