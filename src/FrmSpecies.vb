@@ -163,7 +163,7 @@ Public Class FrmSpecies
             ReDim Preserve pred_col(a)
             ' Colours are stored as packed ARGB integers, written with ToArgb at OK, and restored
             ' here with FromArgb.
-            pred_col(a) = System.Drawing.Color.FromArgb(CInt(ds.predator(a).PredColor))
+            pred_col(a) = System.Drawing.Color.FromArgb(ds.predator(a).PredColor)
 
             ReDim Preserve PredHach_index(a)
             ' The stored pattern index is used directly, with no range check.
@@ -256,7 +256,7 @@ Public Class FrmSpecies
             pnl_low.Controls.Add(tb_preyLow_abund(a))
             ReDim Preserve preyLow_col(a)
 
-            preyLow_col(a) = System.Drawing.Color.FromArgb(CInt(ds.preylow(a).PreyLowColor))
+            preyLow_col(a) = System.Drawing.Color.FromArgb(ds.preylow(a).PreyLowColor)
 
 
             ReDim Preserve PreyLowHach_index(a)
@@ -345,7 +345,7 @@ Public Class FrmSpecies
             pnl_top.Controls.Add(tb_preyTop_abund(a))
             ReDim Preserve preyTop_col(a)
 
-            preyTop_col(a) = System.Drawing.Color.FromArgb(CInt(ds.preytop(a).PreyTopColor))
+            preyTop_col(a) = System.Drawing.Color.FromArgb(ds.preytop(a).PreyTopColor)
 
 
             ReDim Preserve PreyTopHach_index(a)
@@ -1559,7 +1559,7 @@ Public Class FrmSpecies
     Private Sub men_import_predator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_import_predator.Click
         Dim delimiter1(0) As Char
         ' Fields are split on semicolons, so commas stay free for the colour components.
-        delimiter1(0) = CType(";", Char)
+        delimiter1(0) = ";"c
         Dim entries As String()
         Dim data As String
         Dim streamreader As StreamReader
@@ -1615,7 +1615,7 @@ Public Class FrmSpecies
                             ' "128,0,128,255" is half transparent.
                             If entries(2).Contains(",") Then
                                 Dim delimiter2(0) As Char
-                                delimiter2(0) = CType(",", Char)
+                                delimiter2(0) = ","c
                                 Dim entries2 As String()
                                 entries2 = entries(2).Split(delimiter2)
                                 ' Padding to four parts makes the fourth Nothing when only three
@@ -1696,7 +1696,7 @@ Public Class FrmSpecies
     ''' </summary>
     Private Sub men_import_preytop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_import_preytop.Click
         Dim delimiter1(0) As Char
-        delimiter1(0) = CType(";", Char)
+        delimiter1(0) = ";"c
         Dim entries As String()
         Dim data As String
         Dim streamreader As StreamReader
@@ -1739,7 +1739,7 @@ Public Class FrmSpecies
                         Try
                             If entries(2).Contains(",") Then
                                 Dim delimiter2(0) As Char
-                                delimiter2(0) = CType(",", Char)
+                                delimiter2(0) = ","c
                                 Dim entries2 As String()
                                 entries2 = entries(2).Split(delimiter2)
                                 ReDim Preserve entries2(3)
@@ -1804,7 +1804,7 @@ Public Class FrmSpecies
     ''' </summary>
     Private Sub men_import_preylow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_import_preylow.Click
         Dim delimiter1(0) As Char
-        delimiter1(0) = CType(";", Char)
+        delimiter1(0) = ";"c
         Dim entries As String()
         Dim data As String
         Dim streamreader As StreamReader
@@ -1847,7 +1847,7 @@ Public Class FrmSpecies
                         Try
                             If entries(2).Contains(",") Then
                                 Dim delimiter2(0) As Char
-                                delimiter2(0) = CType(",", Char)
+                                delimiter2(0) = ","c
                                 Dim entries2 As String()
                                 entries2 = entries(2).Split(delimiter2)
                                 ReDim Preserve entries2(3)

@@ -392,7 +392,7 @@ Partial Public Class frmWeb
                     If preds > 0 Or summe_allerlinks_TopDown > 0 Or summe_allerlinks_LowUp > 0 Then
                         ' The predator header is also shown when there are no predators but links
                         ' exist at this level.
-                        g.DrawString(CStr(FrmOptions.txt_head_pred.Text), fnt_hd, b, 1040, y)
+                        g.DrawString(FrmOptions.txt_head_pred.Text, fnt_hd, b, 1040, y)
                         y = y + 22
                     End If
 
@@ -420,7 +420,7 @@ Partial Public Class frmWeb
 
                     'preytop
                     If preysTop > 0 Or summe_allerlinks_TopDown > 0 Or summe_allerlinks_TopUp > 0 Then
-                        g.DrawString(CStr(FrmOptions.txt_head_preytop.Text), fnt_hd, b, 1040, y)
+                        g.DrawString(FrmOptions.txt_head_preytop.Text, fnt_hd, b, 1040, y)
                         y = y + 22
                     End If
 
@@ -442,7 +442,7 @@ Partial Public Class frmWeb
 
                     'preylow
                     If preysLow > 0 Or summe_allerlinks_LowDown > 0 Then
-                        g.DrawString(CStr(FrmOptions.txt_head_preylow.Text), fnt_hd, b, 1040, y)
+                        g.DrawString(FrmOptions.txt_head_preylow.Text, fnt_hd, b, 1040, y)
                         y = y + 22
                     End If
 
@@ -467,7 +467,7 @@ Partial Public Class frmWeb
 
                     'preytop
                     If preysTop > 0 Or summe_allerlinks_TopDown > 0 Or summe_allerlinks_TopUp > 0 Then
-                        g.DrawString(CStr(FrmOptions.txt_head_preytop.Text), fnt_hd, b, 1040, y)
+                        g.DrawString(FrmOptions.txt_head_preytop.Text, fnt_hd, b, 1040, y)
                         y = y + 22
                     End If
 
@@ -489,7 +489,7 @@ Partial Public Class frmWeb
                     'pred
 
                     If preds > 0 Then
-                        g.DrawString(CStr(FrmOptions.txt_head_pred.Text), fnt_hd, b, 1040, y)
+                        g.DrawString(FrmOptions.txt_head_pred.Text, fnt_hd, b, 1040, y)
                         y = y + 22
                     End If
 
@@ -511,7 +511,7 @@ Partial Public Class frmWeb
 
                     'preylow
                     If preysLow > 0 Or summe_allerlinks_LowDown > 0 Then
-                        g.DrawString(CStr(FrmOptions.txt_head_preylow.Text), fnt_hd, b, 1040, y)
+                        g.DrawString(FrmOptions.txt_head_preylow.Text, fnt_hd, b, 1040, y)
                         y = y + 22
                     End If
 

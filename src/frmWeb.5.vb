@@ -78,7 +78,7 @@ Partial Public Class frmWeb
         FrmLegend.pb_legend.Image = FrmLegend.bmp_legend
     End Sub
     Private Sub men_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_help.Click
-        Dim adobe_dir As String = My.Application.Info.DirectoryPath.ToString
+        Dim adobe_dir As String = My.Application.Info.DirectoryPath
         ' The manual is looked up next to the executable. Starting a PDF path opens it with the
         ' shell's default viewer.
         If File.Exists(adobe_dir & "\Manual-FWD.pdf") = True Then
@@ -111,7 +111,7 @@ Partial Public Class frmWeb
         About.Show()
     End Sub
     Private Sub men_license_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles men_license.Click
-        Dim adobe_dir As String = My.Application.Info.DirectoryPath.ToString
+        Dim adobe_dir As String = My.Application.Info.DirectoryPath
         If File.Exists(adobe_dir & "\license.pdf") = True Then
             Dim readme As New Process
             ' Under Unix, Mono's shell start answers "Access denied", so xdg-open is given the path.
@@ -183,13 +183,13 @@ Partial Public Class frmWeb
                 ' label, abundance and colour arrays are read by the same index up to the level's
                 ' count, so a level with no species writes no line.
                 For i As Integer = 0 To FrmSpecies.count_preyLow - 1
-                    foto_lev.WriteLine(FrmSpecies.tb_preyLow_lbl(i).Text & "_1,bottom," & FrmSpecies.tb_preyLow_abund(i).Text & "," & CInt(FrmSpecies.preyLow_col(i).R) & "," & CInt(FrmSpecies.preyLow_col(i).G) & "," & CInt(FrmSpecies.preyLow_col(i).B))
+                    foto_lev.WriteLine(FrmSpecies.tb_preyLow_lbl(i).Text & "_1,bottom," & FrmSpecies.tb_preyLow_abund(i).Text & "," & FrmSpecies.preyLow_col(i).R & "," & FrmSpecies.preyLow_col(i).G & "," & FrmSpecies.preyLow_col(i).B)
                 Next
                 For i As Integer = 0 To FrmSpecies.count_pred - 1
-                    foto_lev.WriteLine(FrmSpecies.tb_pred_lbl(i).Text & "_2,mid," & FrmSpecies.tb_pred_abund(i).Text & "," & CInt(FrmSpecies.pred_col(i).R) & "," & CInt(FrmSpecies.pred_col(i).G) & "," & CInt(FrmSpecies.pred_col(i).B))
+                    foto_lev.WriteLine(FrmSpecies.tb_pred_lbl(i).Text & "_2,mid," & FrmSpecies.tb_pred_abund(i).Text & "," & FrmSpecies.pred_col(i).R & "," & FrmSpecies.pred_col(i).G & "," & FrmSpecies.pred_col(i).B)
                 Next
                 For i As Integer = 0 To FrmSpecies.count_preyTop - 1
-                    foto_lev.WriteLine(FrmSpecies.tb_preyTop_lbl(i).Text & "_3,top," & FrmSpecies.tb_preyTop_abund(i).Text & "," & CInt(FrmSpecies.preyTop_col(i).R) & "," & CInt(FrmSpecies.preyTop_col(i).G) & "," & CInt(FrmSpecies.preyTop_col(i).B))
+                    foto_lev.WriteLine(FrmSpecies.tb_preyTop_lbl(i).Text & "_3,top," & FrmSpecies.tb_preyTop_abund(i).Text & "," & FrmSpecies.preyTop_col(i).R & "," & FrmSpecies.preyTop_col(i).G & "," & FrmSpecies.preyTop_col(i).B)
                 Next
                 foto_lev.Close()
 
