@@ -921,9 +921,7 @@ Public Class FrmSpecies
             .ReadOnly = True
         End With
         pnl_mid.Controls.Add(tb_pred_abund(i))
-        Dim pred_col_now As Color
-        pred_col_now = New System.Drawing.Color
-        pred_col_now = txt_name.BackColor
+        Dim pred_col_now As Color = txt_name.BackColor
         Dim pred_col_blend As SolidBrush = New SolidBrush(pred_col_now)
         Dim pred_col_blend_horizontal As HatchBrush = New HatchBrush(HatchStyle.Horizontal, Color.Black, pred_col_now)
         Dim pred_col_blend_vertical As HatchBrush = New HatchBrush(HatchStyle.Vertical, Color.Black, pred_col_now)
@@ -1032,8 +1030,7 @@ Public Class FrmSpecies
         ReDim Preserve preyLow_col(i)
         preyLow_col(i) = txt_name.BackColor
 
-        Dim preyLow_col_now As Color = New System.Drawing.Color
-        preyLow_col_now = txt_name.BackColor
+        Dim preyLow_col_now As Color = txt_name.BackColor
         Dim preyLow_col_blend As SolidBrush = New SolidBrush(preyLow_col_now)
         Dim preyLow_col_blend_horizontal As HatchBrush = New HatchBrush(HatchStyle.Horizontal, Color.Black, preyLow_col_now)
         Dim preyLow_col_blend_vertical As HatchBrush = New HatchBrush(HatchStyle.Vertical, Color.Black, preyLow_col_now)
@@ -1139,8 +1136,7 @@ Public Class FrmSpecies
         ReDim Preserve preyTop_col(i)
         preyTop_col(i) = txt_name.BackColor
 
-        Dim preyTop_col_now As New Color
-        preyTop_col_now = txt_name.BackColor
+        Dim preyTop_col_now As Color = txt_name.BackColor
         Dim preyTop_col_blend As SolidBrush = New SolidBrush(preyTop_col_now)
         Dim preyTop_col_blend_horizontal As HatchBrush = New HatchBrush(HatchStyle.Horizontal, Color.Black, preyTop_col_now)
         Dim preyTop_col_blend_vertical As HatchBrush = New HatchBrush(HatchStyle.Vertical, Color.Black, preyTop_col_now)
@@ -1238,14 +1234,11 @@ Public Class FrmSpecies
                 ' The swatch below is drawn solid to match.
                 PreyTopHach_index(i) = 0
 
-                Dim preyTop_col_now As New Color
-                preyTop_col_now = preyTop_col(i)
-                Dim preyTop_col_blend As SolidBrush = New SolidBrush(preyTop_col_now)
-                Dim pb_preyTop_col_blend As Brush = preyTop_col_blend
+                Dim preyTop_col_blend As SolidBrush = New SolidBrush(preyTop_col(i))
 
                 bmp = New Bitmap(30, 20)
                 g = Graphics.FromImage(bmp)
-                g.FillRectangle(pb_preyTop_col_blend, 0, 0, 30, 20)
+                g.FillRectangle(preyTop_col_blend, 0, 0, 30, 20)
                 ' Only the swatch image is replaced; the PictureBox keeps its place and name.
                 pb_PreyTopHach(i).BackgroundImage = bmp
                 index = index + 1
@@ -1277,14 +1270,11 @@ Public Class FrmSpecies
                 End If
                 pred_col(i) = AutoColor(index)
                 PredHach_index(i) = 0
-                Dim pred_col_now As New Color
-                pred_col_now = pred_col(i)
-                Dim pred_col_blend As SolidBrush = New SolidBrush(pred_col_now)
-                Dim pb_pred_col_blend As Brush = pred_col_blend
+                Dim pred_col_blend As SolidBrush = New SolidBrush(pred_col(i))
 
                 bmp = New Bitmap(30, 20)
                 g = Graphics.FromImage(bmp)
-                g.FillRectangle(pb_pred_col_blend, 0, 0, 30, 20)
+                g.FillRectangle(pred_col_blend, 0, 0, 30, 20)
                 pb_PredHach(i).BackgroundImage = bmp
                 index = index + 1
             Next
@@ -1315,14 +1305,11 @@ Public Class FrmSpecies
                 End If
                 preyLow_col(i) = AutoColor(index)
                 PreyLowHach_index(i) = 0
-                Dim preyLow_col_now As New Color
-                preyLow_col_now = preyLow_col(i)
-                Dim preyLow_col_blend As SolidBrush = New SolidBrush(preyLow_col_now)
-                Dim pb_preyLow_col_blend As Brush = preyLow_col_blend
+                Dim preyLow_col_blend As SolidBrush = New SolidBrush(preyLow_col(i))
 
                 bmp = New Bitmap(30, 20)
                 g = Graphics.FromImage(bmp)
-                g.FillRectangle(pb_preyLow_col_blend, 0, 0, 30, 20)
+                g.FillRectangle(preyLow_col_blend, 0, 0, 30, 20)
                 pb_PreyLowHach(i).BackgroundImage = bmp
                 index = index + 1
             Next
@@ -1388,8 +1375,7 @@ Public Class FrmSpecies
                 ' Color is a value type, so later changes to one level's colour do not affect the
                 ' other.
                 preyTop_col(i) = pred_col(i)
-                Dim preyTop_col_now As New Color
-                preyTop_col_now = preyTop_col(i)
+                Dim preyTop_col_now As Color = preyTop_col(i)
                 Dim preyTop_col_blend As SolidBrush = New SolidBrush(preyTop_col_now)
 
 
